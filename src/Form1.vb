@@ -45,6 +45,7 @@ Public Class Form1
         If e.Button = Windows.Forms.MouseButtons.Right Then
             Notes.Location = e.Location
             Notes.Show()
+            URTB = Notes.RichTextBox1
             ' Set after Show so the note sits above this always-on-top layer.
             Notes.TopMost = True
 
@@ -175,5 +176,6 @@ Public Class Form1
 
     Private Sub TextToolStripMenuItem1_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles TextToolStripMenuItem1.Click
         Notes.Show()
+        URTB = Notes.RichTextBox1
     End Sub
 End Class
