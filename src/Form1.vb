@@ -101,6 +101,7 @@ Public Class Form1
             myAlpha = 200
             p = New Pen(Color.FromArgb(myAlpha, myUserColor), myPenWidth)
             e.Graphics.DrawPath(p, mousePath)
+            p.Dispose()
 
         Catch
 
