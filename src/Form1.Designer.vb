@@ -29,12 +29,12 @@ Partial Class Form1
         Me.HideToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.ToolStripSeparator1 = New System.Windows.Forms.ToolStripSeparator
         Me.PenToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
-        Me.TextToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.ResetToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.ToolStripSeparator2 = New System.Windows.Forms.ToolStripSeparator
         Me.HelpToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.AboutSketchScreenToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.ExitSketchScreenToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
-        Me.TextToolStripMenuItem1 = New System.Windows.Forms.ToolStripMenuItem
+        Me.TextToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.ContextMenuStrip1.SuspendLayout()
         Me.SuspendLayout()
         '
@@ -47,7 +47,7 @@ Partial Class Form1
         '
         'ContextMenuStrip1
         '
-        Me.ContextMenuStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.HideToolStripMenuItem, Me.ToolStripSeparator1, Me.PenToolStripMenuItem, Me.TextToolStripMenuItem1, Me.TextToolStripMenuItem, Me.ToolStripSeparator2, Me.HelpToolStripMenuItem, Me.AboutSketchScreenToolStripMenuItem, Me.ExitSketchScreenToolStripMenuItem})
+        Me.ContextMenuStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.HideToolStripMenuItem, Me.ToolStripSeparator1, Me.PenToolStripMenuItem, Me.TextToolStripMenuItem, Me.ResetToolStripMenuItem, Me.ToolStripSeparator2, Me.HelpToolStripMenuItem, Me.AboutSketchScreenToolStripMenuItem, Me.ExitSketchScreenToolStripMenuItem})
         Me.ContextMenuStrip1.Name = "ContextMenuStrip1"
         Me.ContextMenuStrip1.Size = New System.Drawing.Size(153, 192)
         Me.ContextMenuStrip1.Text = "SketchScreen Menu"
@@ -69,11 +69,11 @@ Partial Class Form1
         Me.PenToolStripMenuItem.Size = New System.Drawing.Size(152, 22)
         Me.PenToolStripMenuItem.Text = "Pen"
         '
-        'TextToolStripMenuItem
+        'ResetToolStripMenuItem
         '
-        Me.TextToolStripMenuItem.Name = "TextToolStripMenuItem"
-        Me.TextToolStripMenuItem.Size = New System.Drawing.Size(152, 22)
-        Me.TextToolStripMenuItem.Text = "Reset"
+        Me.ResetToolStripMenuItem.Name = "ResetToolStripMenuItem"
+        Me.ResetToolStripMenuItem.Size = New System.Drawing.Size(152, 22)
+        Me.ResetToolStripMenuItem.Text = "Reset"
         '
         'ToolStripSeparator2
         '
@@ -98,11 +98,11 @@ Partial Class Form1
         Me.ExitSketchScreenToolStripMenuItem.Size = New System.Drawing.Size(152, 22)
         Me.ExitSketchScreenToolStripMenuItem.Text = "Exit"
         '
-        'TextToolStripMenuItem1
+        'TextToolStripMenuItem
         '
-        Me.TextToolStripMenuItem1.Name = "TextToolStripMenuItem1"
-        Me.TextToolStripMenuItem1.Size = New System.Drawing.Size(152, 22)
-        Me.TextToolStripMenuItem1.Text = "Text"
+        Me.TextToolStripMenuItem.Name = "TextToolStripMenuItem"
+        Me.TextToolStripMenuItem.Size = New System.Drawing.Size(152, 22)
+        Me.TextToolStripMenuItem.Text = "Text"
         '
         'Form1
         '
@@ -126,13 +126,13 @@ Partial Class Form1
     Friend WithEvents NotifyIcon1 As System.Windows.Forms.NotifyIcon
     Friend WithEvents ContextMenuStrip1 As System.Windows.Forms.ContextMenuStrip
     Friend WithEvents PenToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents TextToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ResetToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ToolStripSeparator1 As System.Windows.Forms.ToolStripSeparator
     Friend WithEvents HideToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ToolStripSeparator2 As System.Windows.Forms.ToolStripSeparator
     Friend WithEvents ExitSketchScreenToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents AboutSketchScreenToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents HelpToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents TextToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents TextToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
 
 End Class

@@ -134,7 +134,7 @@ Public Class Form1
 
     End Sub
 
-    Private Sub TextToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles TextToolStripMenuItem.Click
+    Private Sub ResetToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ResetToolStripMenuItem.Click
         Me.BackColor = Color.White
         Me.Opacity = 0.5
         ' The colour switches around this leave the layer in click-through mode afterwards.
@@ -175,7 +175,7 @@ Public Class Form1
 
     End Sub
 
-    Private Sub TextToolStripMenuItem1_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles TextToolStripMenuItem1.Click
+    Private Sub TextToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles TextToolStripMenuItem.Click
         Notes.Show()
         URTB = Notes.RichTextBox1
     End Sub

@@ -99,7 +99,7 @@ Public Class Form1Tests
     Public Sub ResetClearsTheStrokesAndLeavesClickThroughMode()
         PenToolStripMenuItem.PerformClick()
         Drag(20, 120, 20)
-        TextToolStripMenuItem.PerformClick()
+        ResetToolStripMenuItem.PerformClick()
         Assert.False(Ink(70, 20))
         Assert.Equal(Color.WhiteSmoke, BackColor)
         Assert.Equal(1.0, Opacity)
@@ -123,7 +123,7 @@ Public Class Form1Tests
 
     <Fact>
     Public Sub TextShowsTheNote()
-        TextToolStripMenuItem1.PerformClick()
+        TextToolStripMenuItem.PerformClick()
         Assert.True(Forms.Notes.Visible)
     End Sub
 
@@ -139,9 +139,9 @@ Public Class Form1Tests
 
     <Fact>
     Public Sub CtrlAndAKeyTypedInANoteOpenedAgainReturnToClickThrough()
-        TextToolStripMenuItem1.PerformClick()
+        TextToolStripMenuItem.PerformClick()
         Forms.Notes.Close()
-        TextToolStripMenuItem1.PerformClick()
+        TextToolStripMenuItem.PerformClick()
         PenToolStripMenuItem.PerformClick()
         CtrlKeyOn(Forms.Notes.RichTextBox1)
         Assert.False(Drawing())
